@@ -11,8 +11,9 @@ Public Class control_Google_Birthday
     Public ReadOnly Property BirthdayIsEmpty() As Boolean
         Get
             If IsNothing(cbo_Day.SelectedItem) And IsNothing(cbo_Month.SelectedItem) And cbo_Year.Text = "" Then Return True
-            ' Index 0 is the "--" placeholder in the day list, so it counts as unset, like -1.
-            If (cbo_Day.SelectedIndex = 0 Or cbo_Day.SelectedIndex = -1) And (cbo_Month.SelectedIndex = 0 Or cbo_Month.SelectedIndex = -1) And cbo_Year.Text = "" Then Return True
+            ' Index 0 is the "--" placeholder in the day list, so it counts as unset, like -1. The
+            ' month list holds only the 12 names, so index 0 is January.
+            If (cbo_Day.SelectedIndex = 0 Or cbo_Day.SelectedIndex = -1) And cbo_Month.SelectedIndex = -1 And cbo_Year.Text = "" Then Return True
             Return False
         End Get
     End Property
@@ -34,7 +35,7 @@ Public Class control_Google_Birthday
             If (cbo_Day.SelectedIndex = -1) Or (cbo_Day.SelectedIndex = 0) Then HasDay = False
 
             If IsNothing(cbo_Month.SelectedItem) Then HasMonth = False
-            If (cbo_Month.SelectedIndex = -1) Or (cbo_Month.SelectedIndex = 0) Then HasMonth = False
+            If cbo_Month.SelectedIndex = -1 Then HasMonth = False
 
             If cbo_Year.Text.Length = 0 Then HasYear = False
             If HasYear Then

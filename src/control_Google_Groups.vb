@@ -48,7 +48,7 @@ Public Class control_Google_Groups
                     html &= ", " & n.Text
                 End If
             Next
-            html = Replace(html, "System Group: ", "", , , CompareMethod.Binary)
+            html = html.Replace("System Group: ", "")
             If html.Length > 2 Then
                 html = Strings.Right(html, html.Length - 2)
             End If

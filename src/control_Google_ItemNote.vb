@@ -9,7 +9,7 @@ Public Class control_Google_ItemNote
     Public Overrides Property Text() As String
         Get
             ' The stored form uses LF alone, while the text box needs CrLf to show line breaks.
-            Return Replace(txtNotes.Text, vbCrLf, Chr(10))
+            Return txtNotes.Text.Replace(vbCrLf, Chr(10))
         End Get
         Set(ByVal value As String)
             ByPass = True
@@ -54,7 +54,7 @@ Public Class control_Google_ItemNote
     End Sub
 
     Private Sub rbtn_DeleteMe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtn_DeleteMe.Click
-        txtNotes.Text = ""
+        Text = ""
         RaiseEvent ItemChanged(Me, New System.EventArgs)
         Expanded = False
     End Sub
