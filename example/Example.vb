@@ -85,7 +85,7 @@ Public Class Example
                 Next
                 report &= "Counts: e-mail " & Emails.GetEmailAddresses.Count & ", phone " & Phones.GetPhoneNumbers.Count & ", IM " & IMs.GetIMAddresses.Count &
                     ", postal " & Addresses.GetPostalAddresses.Count & ", dates " & Dates.GetEventDates.Count & vbCrLf
-                report &= "Birthday: " & If(Birthday.HasValidBirthday, Birthday.Birthday, Birthday.ErrorMessage) & vbCrLf
+                report &= "Birthday: " & If(Birthday.BirthdayIsEmpty, "", If(Birthday.HasValidBirthday, Birthday.Birthday, Birthday.ErrorMessage)) & vbCrLf
                 report &= "Notes: " & Notes.Text & vbCrLf
                 report &= "Groups: " & Groups.ToHTML & " (" & Groups.GetMemberships.Count & " memberships)"
                 MessageBox.Show(report, "Save")

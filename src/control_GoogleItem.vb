@@ -150,9 +150,10 @@ Public Class control_GoogleItem
         Me.SetTypeList_HomeWorkOther(e_Mail.Label)
 
         Dim __Type As String = "Work"
-        ' When both flags are set, Other wins. With neither set, the type is Work.
+        ' A non-empty Label is the type. Else, when both flags are set, Other wins; with neither, Work.
         If e_Mail.Home Then __Type = "Home"
         If e_Mail.Other Then __Type = "Other"
+        If Not String.IsNullOrEmpty(e_Mail.Label) Then __Type = e_Mail.Label
         Bypass = True
         Me.cbo_Type.Text = __Type
         Bypass = False
@@ -175,6 +176,7 @@ Public Class control_GoogleItem
         Dim __Type As String = "Work"
         If e_Phone.Home Then __Type = "Home"
         If e_Phone.Other Then __Type = "Other"
+        If Not String.IsNullOrEmpty(e_Phone.Label) Then __Type = e_Phone.Label
         Bypass = True
         Me.cbo_Type.Text = __Type
         Bypass = False

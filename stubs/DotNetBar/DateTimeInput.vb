@@ -41,6 +41,10 @@ Namespace DevComponents.Editors.DateTimeAdv
         Public Sub New()
             m_Value = MinDate
             Controls.Add(Picker)
+            ' While empty the picker holds the current date, and picking that again raises no ValueChanged; so
+            ' the date picked from Mono's drop-down calendar (its private month_calendar) is taken here.
+            AddHandler DirectCast(GetType(DateTimePicker).GetField("month_calendar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Picker), MonthCalendar).DateSelected,
+                Sub(sender, e) If m_IsEmpty Then Value = e.Start
         End Sub
 
         Public ReadOnly Property IsEmpty As Boolean

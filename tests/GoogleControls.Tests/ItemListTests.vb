@@ -65,6 +65,22 @@ Public Class ItemListTests
         Assert.Equal({3, 4}, RowsOf(Of control_GoogleItem)(mails).Select(Function(r) r.cbo_Type.Items.Count))
     End Sub
 
+    <Fact> Sub LabelledEmailAndPhone_ShowTheLabel_AndKeepItAfterAnEdit()
+        Dim mails As control_Google_ItemList = EmailList(New EMail With {.Address = "ann@cottage.example", .Label = "Cottage"})
+        Dim phones As control_Google_ItemList = Host(New control_Google_ItemList)
+        phones.Display(New ExtensionCollection(Of PhoneNumber) From {New PhoneNumber With {.Value = "555-0100", .Label = "Boat"}})
+        Dim mailRow As control_GoogleItem = RowsOf(Of control_GoogleItem)(mails).Single()
+        Dim phoneRow As control_GoogleItem = RowsOf(Of control_GoogleItem)(phones).Single()
+        Assert.Equal({"Cottage", "Boat"}, {mailRow.cbo_Type.Text, phoneRow.cbo_Type.Text})
+
+        Box(mailRow).Text = "ann@boat.example"
+        Box(phoneRow).Text = "555-0199"
+        Dim mail As EMail = mails.GetEmailAddresses().Single()
+        Dim phone As PhoneNumber = phones.GetPhoneNumbers().Single()
+        Assert.Equal({"ann@boat.example", "Cottage", Nothing, "555-0199", "Boat", Nothing}, {mail.Address, mail.Label, mail.Rel, phone.Value, phone.Label, phone.Rel})
+        Assert.Equal("ann@boat.example - Cottage<br/>", mails.ToHTML())
+    End Sub
+
     <Fact> Sub PostalAddress_ShowsCrLf_StoresLf_AndDropsEmptyLines()
         Dim address As New StructuredPostalAddress With {.FormattedAddress = "1 Main Street" & vbLf & "Springfield", .Label = "Office"}
         Dim list As control_Google_ItemList = Host(New control_Google_ItemList)
