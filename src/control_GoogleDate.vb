@@ -82,8 +82,9 @@ Public Class control_GoogleDate
             Dim e_Vent As Google.GData.Contacts.Event = Tag
             e_Vent.When = New [When](DateTime_Date.Value, DateTime_Date.Value, True)
             ' This also writes the current type into the event, and that call sets Dirty and
-            ' raises ItemChanged on its own.
+            ' raises ItemChanged on its own, so the edit is reported once.
             cbo_Type_TextChanged(Me, New System.EventArgs)
+            Return
         End If
         Dirty = True
         RaiseEvent ItemChanged(Tag)

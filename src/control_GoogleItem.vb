@@ -103,7 +103,7 @@ Public Class control_GoogleItem
         ' This is a substring test, so a label such as "talk" counts as known and is not added.
         If Not String.IsNullOrEmpty(CurrentValue) AndAlso _
             InStr("google talk aim yahoo skype qq msn icq jabber", CurrentValue.ToLower) = 0 Then
-            Me.cbo_Type.Items.Add(New DevComponents.DotNetBar.ComboBoxItem(CurrentValue))
+            Me.cbo_Type.Items.Add(CurrentValue)
         End If
 
     End Sub

@@ -59,10 +59,9 @@ Public Class control_Google_ItemList
     ''' <remarks></remarks>
     Public Function ToHTML() As String
         Dim sHTML As String = ""
-        ' BringToFront moves each new entry to index 0 of Controls, so this loop runs from the
-        ' newest entry to the oldest, the reverse of the display order. The Get functions follow
-        ' the same order.
-        For Each ctl As Control In Me.Controls
+        ' BringToFront moves each new entry to index 0 of Controls, so this loop runs over them in
+        ' reverse, oldest first, as they are displayed. The Get functions follow the same order.
+        For Each ctl As Control In Me.Controls.Cast(Of Control).Reverse
             If TypeOf ctl Is control_GoogleItem Then
                 sHTML &= DirectCast(ctl, control_GoogleItem).ToHTML
             ElseIf TypeOf ctl Is control_GoogleDate Then
@@ -95,10 +94,10 @@ Public Class control_Google_ItemList
         RaiseEvent ItemChanged(Me, New EventArgs)
     End Sub
     Public Sub Clear()
-        ' Goes backwards because RemoveAt shifts the later indices down. Only entry controls are
-        ' removed, so the add button always stays.
+        ' Goes backwards because disposing an entry removes it and shifts the later indices down.
+        ' Only entry controls are removed, so the add button always stays.
         For I As Integer = Me.Controls.Count - 1 To 0 Step -1
-            If TypeOf Me.Controls(I) Is control_GoogleItem Or TypeOf Me.Controls(I) Is control_GoogleDate Then Me.Controls.RemoveAt(I)
+            If TypeOf Me.Controls(I) Is control_GoogleItem Or TypeOf Me.Controls(I) Is control_GoogleDate Then Me.Controls(I).Dispose()
         Next
         Me.Tag = New Object
         ' Each removal above fires ControlRemoved, which sets Dirty to True, so the flag has to be
@@ -123,7 +122,7 @@ Public Class control_Google_ItemList
     Public Function GetPostalAddresses() As ExtensionCollection(Of Google.GData.Extensions.StructuredPostalAddress)
         Dim Address As ExtensionCollection(Of Google.GData.Extensions.StructuredPostalAddress) = New ExtensionCollection(Of Google.GData.Extensions.StructuredPostalAddress)
 
-        For Each ctl As Control In Me.Controls
+        For Each ctl As Control In Me.Controls.Cast(Of Control).Reverse
             If TypeOf ctl Is control_GoogleItem Then
                 ' Entries without data are skipped, so a freshly added blank entry is left out of
                 ' the result.
@@ -193,7 +192,7 @@ Public Class control_Google_ItemList
     Public Function GetEmailAddresses() As ExtensionCollection(Of Google.GData.Extensions.EMail)
 
         Dim Addresses As ExtensionCollection(Of Google.GData.Extensions.EMail) = New ExtensionCollection(Of Google.GData.Extensions.EMail)
-        For Each ctl As Control In Me.Controls
+        For Each ctl As Control In Me.Controls.Cast(Of Control).Reverse
             If TypeOf ctl Is control_GoogleItem Then
                 If DirectCast(ctl, control_GoogleItem).HasData = True Then
                     If TypeOf ctl.Tag Is Google.GData.Extensions.EMail Then
@@ -246,7 +245,7 @@ Public Class control_Google_ItemList
     Public Function GetPhoneNumbers() As ExtensionCollection(Of Google.GData.Extensions.PhoneNumber)
 
         Dim Phones As ExtensionCollection(Of Google.GData.Extensions.PhoneNumber) = New ExtensionCollection(Of Google.GData.Extensions.PhoneNumber)
-        For Each ctl As Control In Me.Controls
+        For Each ctl As Control In Me.Controls.Cast(Of Control).Reverse
             If TypeOf ctl Is control_GoogleItem Then
                 If DirectCast(ctl, control_GoogleItem).HasData = True Then
                     If TypeOf ctl.Tag Is Google.GData.Extensions.PhoneNumber Then
@@ -300,7 +299,7 @@ Public Class control_Google_ItemList
     Public Function GetEventDates() As ExtensionCollection(Of Google.GData.Contacts.Event)
 
         Dim Events As ExtensionCollection(Of Google.GData.Contacts.Event) = New ExtensionCollection(Of Google.GData.Contacts.Event)
-        For Each ctl As Control In Me.Controls
+        For Each ctl As Control In Me.Controls.Cast(Of Control).Reverse
             If TypeOf ctl Is control_GoogleDate Then
                 If DirectCast(ctl, control_GoogleDate).HasDate = True Then
                     If TypeOf ctl.Tag Is Google.GData.Contacts.Event Then
@@ -351,7 +350,7 @@ Public Class control_Google_ItemList
     Public Function GetIMAddresses() As ExtensionCollection(Of Google.GData.Extensions.IMAddress)
 
         Dim Addresses As ExtensionCollection(Of Google.GData.Extensions.IMAddress) = New ExtensionCollection(Of Google.GData.Extensions.IMAddress)
-        For Each ctl As Control In Me.Controls
+        For Each ctl As Control In Me.Controls.Cast(Of Control).Reverse
             If TypeOf ctl Is control_GoogleItem Then
                 If DirectCast(ctl, control_GoogleItem).HasData = True Then
                     If TypeOf ctl.Tag Is Google.GData.Extensions.IMAddress Then

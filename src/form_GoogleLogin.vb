@@ -24,16 +24,25 @@ Public Class form_GoogleLogin
             TextBoxX1.AutoCompleteCustomSource.Add(My.Settings.GoogleUser)
             CheckBoxX1.Checked = True
             TextBoxX1.Text = My.Settings.GoogleUser
-            TextBoxX2.Text = My.Settings.GooglePassword
+            Try
+                TextBoxX2.Text = Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(My.Settings.GooglePassword), Nothing, DataProtectionScope.CurrentUser))
+            Catch ex As Exception
+                'Result = a password saved before it was encrypted is read as it stands
+                TextBoxX2.Text = My.Settings.GooglePassword
+            End Try
         End If
     End Sub
 
     Private Sub rbtn_SignIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtn_SignIn.Click
 
-        'UPDATE ACCOUNT SETTINGS FOR THIS USER....
+        'UPDATE ACCOUNT SETTINGS FOR THIS USER (PASSWORD ENCRYPTED FOR THIS USER), OR ERASE THEM....
         If CheckBoxX1.Checked Then
             My.Settings.GoogleUser = TextBoxX1.Text
-            My.Settings.GooglePassword = TextBoxX2.Text
+            My.Settings.GooglePassword = Convert.ToBase64String(ProtectedData.Protect(Encoding.UTF8.GetBytes(TextBoxX2.Text), Nothing, DataProtectionScope.CurrentUser))
+            My.Settings.Save()
+        Else
+            My.Settings.GoogleUser = ""
+            My.Settings.GooglePassword = ""
             My.Settings.Save()
         End If
 

@@ -88,15 +88,6 @@ Namespace DevComponents.DotNetBar
         Inherits Form
     End Class
 
-    ''' <summary>A combo box item made from its text.</summary>
-    Public Class ComboBoxItem
-        Inherits DevComponents.Editors.ComboItem
-
-        Public Sub New(ByVal text As String)
-            Me.Text = text
-        End Sub
-    End Class
-
 End Namespace
 
 Namespace DevComponents.DotNetBar.Controls

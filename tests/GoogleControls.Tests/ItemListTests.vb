@@ -157,10 +157,11 @@ Public Class ItemListTests
         Assert.DoesNotContain(gone, list.GetEmailAddresses())
     End Sub
 
-    <Fact> Sub ToHTML_ListsFilledRowsNewestFirst_WithTheirType()
+    <Fact> Sub ToHTMLAndGet_ListFilledRowsInDisplayOrder_WithTheirType()
         Dim list As control_Google_ItemList = EmailList(New EMail With {.Address = "a@example.com", .Rel = Work}, New EMail With {.Address = "b@example.com", .Rel = Home})
         list.rbtn_AddItem.PerformClick()
-        Assert.Equal("b@example.com - Home<br/>a@example.com - Work<br/>", list.ToHTML())
+        Assert.Equal("a@example.com - Work<br/>b@example.com - Home<br/>", list.ToHTML())
+        Assert.Equal({"a@example.com", "b@example.com"}, list.GetEmailAddresses().Select(Function(m) m.Address))
         RowsOf(Of control_GoogleItem)(list)(0).cbo_Type.Items.Clear()
         RowsOf(Of control_GoogleItem)(list)(0).cbo_Type.Text = ""
         Assert.Equal("a@example.com<br/>", RowsOf(Of control_GoogleItem)(list)(0).ToHTML())

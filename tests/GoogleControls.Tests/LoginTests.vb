@@ -30,18 +30,24 @@ Public Class LoginTests
         Assert.Equal("secret", contacts.GooglePassword)
         Account.Default.Reload()
         Assert.Equal("jane@example.com", Account.Default.GoogleUser)
-        Assert.Equal("secret", Account.Default.GooglePassword)
+        Assert.DoesNotContain("secret", Account.Default.GooglePassword)
 
         Dim again As form_GoogleLogin = OpenLogin(New control_Google_Contacts)
         Assert.Equal("jane@example.com", again.TextBoxX1.Text)
         Assert.Equal("secret", again.TextBoxX2.Text)
         Assert.True(again.CheckBoxX1.Checked)
+
+        Account.Default.GooglePassword = "saved in plain text"
+        Assert.Equal("saved in plain text", OpenLogin(Nothing).TextBoxX2.Text)
     End Sub
 
-    <Fact> Sub SignIn_NotRemembered_LeavesTheSettingsAlone()
+    <Fact> Sub SignIn_NotRemembered_ErasesTheSavedAccount()
+        Account.Default.GoogleUser = "jane@example.com"
+        Account.Default.GooglePassword = "secret"
+        Account.Default.Save()
         Dim contacts As New control_Google_Contacts
         Dim login As form_GoogleLogin = OpenLogin(contacts)
-        login.TextBoxX1.Text = "jane@example.com"
+        login.CheckBoxX1.Checked = False
         login.rbtn_SignIn.PerformClick()
 
         Assert.Equal("jane@example.com", contacts.GoogleUser)
