@@ -125,12 +125,12 @@ Public Class control_GoogleItem
 
         Me.SetTypeList_InstantMessengers(IM_Address.Label)
 
-        Dim __Type As String = "Google Talk"
+        Dim sType As String = "Google Talk"
         If Not String.IsNullOrEmpty(IM_Address.Label) Then
-            __Type = IM_Address.Label
+            sType = IM_Address.Label
         End If
         Bypass = True
-        Me.cbo_Type.Text = __Type
+        Me.cbo_Type.Text = sType
         Bypass = False
 
         Dirty = False
@@ -149,13 +149,13 @@ Public Class control_GoogleItem
 
         Me.SetTypeList_HomeWorkOther(e_Mail.Label)
 
-        Dim __Type As String = "Work"
+        Dim sType As String = "Work"
         ' A non-empty Label is the type. Else, when both flags are set, Other wins; with neither, Work.
-        If e_Mail.Home Then __Type = "Home"
-        If e_Mail.Other Then __Type = "Other"
-        If Not String.IsNullOrEmpty(e_Mail.Label) Then __Type = e_Mail.Label
+        If e_Mail.Home Then sType = "Home"
+        If e_Mail.Other Then sType = "Other"
+        If Not String.IsNullOrEmpty(e_Mail.Label) Then sType = e_Mail.Label
         Bypass = True
-        Me.cbo_Type.Text = __Type
+        Me.cbo_Type.Text = sType
         Bypass = False
         Dirty = False
         Bypass = False
@@ -173,12 +173,12 @@ Public Class control_GoogleItem
 
         Me.SetTypeList_HomeWorkOther(e_Phone.Label)
 
-        Dim __Type As String = "Work"
-        If e_Phone.Home Then __Type = "Home"
-        If e_Phone.Other Then __Type = "Other"
-        If Not String.IsNullOrEmpty(e_Phone.Label) Then __Type = e_Phone.Label
+        Dim sType As String = "Work"
+        If e_Phone.Home Then sType = "Home"
+        If e_Phone.Other Then sType = "Other"
+        If Not String.IsNullOrEmpty(e_Phone.Label) Then sType = e_Phone.Label
         Bypass = True
-        Me.cbo_Type.Text = __Type
+        Me.cbo_Type.Text = sType
         Bypass = False
         Dirty = False
         Bypass = False
@@ -266,21 +266,21 @@ Public Class control_GoogleItem
 
         If IsNothing(Me.Tag) Then Exit Sub
 
-        Dim ccbbooT As String = Me.cbo_Type.Text
+        Dim sType As String = Me.cbo_Type.Text
 
         ' These members are late-bound, so every type stored in Tag must expose Rel and Label.
         If IsNothing(Me.Tag.Rel) Then Me.Tag.Label = Nothing
 
         If IsNothing(Me.Tag.Label) Then Me.Tag.Rel = Nothing
 
-        If ccbbooT.ToLower = "work" Then
+        If sType.ToLower = "work" Then
             Me.Tag.Rel = "http://schemas.google.com/g/2005#work"
-        ElseIf ccbbooT.ToLower = "home" Then
+        ElseIf sType.ToLower = "home" Then
             Me.Tag.Rel = "http://schemas.google.com/g/2005#home"
-        ElseIf ccbbooT.ToLower = "other" Or String.IsNullOrEmpty(ccbbooT) Then
+        ElseIf sType.ToLower = "other" Or String.IsNullOrEmpty(sType) Then
             Me.Tag.Rel = "http://schemas.google.com/g/2005#other"
         Else
-            Me.Tag.Label = ccbbooT
+            Me.Tag.Label = sType
         End If
         Dirty = True
         RaiseEvent ItemChanged(Me.Tag)
