@@ -1,4 +1,4 @@
-''' <summary>Birthday, notes, groups and the captcha dialog (jobs 5, 10 to 13) and their rules.</summary>
+''' <summary>Birthday, notes, groups and the captcha dialog and their rules.</summary>
 Public Class DetailTests
 
     Private Shared Sub Pick(ByVal birthday As control_Google_Birthday, ByVal day As Integer, ByVal month As Integer, ByVal year As String)

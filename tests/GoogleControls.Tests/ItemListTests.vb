@@ -1,4 +1,4 @@
-''' <summary>The item lists and their rows (jobs 6 to 10) and the rules they rest on.</summary>
+''' <summary>The item lists and their rows and the rules they rest on.</summary>
 Public Class ItemListTests
 
     <Fact> Sub Display_ShowsOneRowPerItemWithItsTextAndType()

@@ -1,6 +1,6 @@
 Imports Account = Google_Controls.My.MySettings
 
-''' <summary>The sign-in dialog and the contacts control it hands the account to (jobs 1 to 4, 14).</summary>
+''' <summary>The sign-in dialog and the contacts control it hands the account to.</summary>
 Public Class LoginTests
     Implements IDisposable
 
